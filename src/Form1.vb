@@ -1,0 +1,245 @@
+Imports System.IO
+
+Public Class Form1
+
+
+
+    Private Function Recursive(ByVal strPath As String)
+        Dim objDir As New System.IO.DirectoryInfo(strPath)
+        Dim aryFI() As System.IO.FileInfo = objDir.GetFiles
+        Dim idx As Integer
+        For idx = 0 To aryFI.Length - 1
+            ListView2.Items.Add(aryFI(idx).FullName.ToString)
+        Next
+        Dim aryDI() As System.IO.DirectoryInfo
+        aryDI = objDir.GetDirectories
+        For idx = 0 To aryDI.Length - 1
+            ListView1.Items.Add(aryDI(idx).FullName.ToString)
+            Recursive(aryDI(idx), 1)
+        Next
+    End Function
+
+    ''' <summary>
+    ''' Depth first: each folder is added before its subfolders.
+    ''' </summary>
+    Private Function Recursive(ByVal oDir As System.IO.DirectoryInfo, ByVal intLevel As Integer)
+        Dim idx As Integer
+        Dim aryFI() As System.IO.FileInfo = oDir.GetFiles
+        For idx = 0 To aryFI.Length - 1
+            ListView2.Items.Add(aryFI(idx).FullName.ToString)
+        Next
+        Dim aryDI() As System.IO.DirectoryInfo
+        aryDI = oDir.GetDirectories
+        For idx = 0 To aryDI.Length - 1
+            ListView1.Items.Add(aryDI(idx).FullName.ToString)
+            Recursive(aryDI(idx), intLevel + 1)
+        Next
+    End Function
+
+ 
+
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        ListView1.Items.Clear()
+        ListView2.Items.Clear()
+        GroupBox4.Text = "RESULT:"
+        FolderBrowserDialog1.ShowDialog()
+        ' The dialog result is not checked. A path of one character or less leaves TextBox1
+        ' unchanged.
+        If FolderBrowserDialog1.SelectedPath.ToString.Length > 1 Then
+            TextBox1.Text = FolderBrowserDialog1.SelectedPath.ToString
+        End If
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If TextBox1.ToString.Length > 1 Then
+            ListView1.Items.Clear()
+            ListView2.Items.Clear()
+            GroupBox4.Text = "RESULT:"
+            If TextBox1.Text.Length < 1 Then
+                MessageBox.Show("Make sure to enter path!")
+            Else
+                ' The root folder is listed first and counted among the folders.
+                ListView1.Items.Add(TextBox1.Text)
+                Label7.Visible = True
+                GroupBox1.Enabled = False
+                GroupBox3.Enabled = False
+                GroupBox4.Enabled = False
+                If CheckBox3.Checked = False Then
+                    Dim Files() As String = Directory.GetFiles(TextBox1.Text)
+                    Dim sFile As String
+                    For Each sFile In Files
+                        ListView2.Items.Add(sFile.ToString)
+                    Next
+                    GroupBox1.Enabled = True
+                    GroupBox3.Enabled = True
+                    GroupBox4.Enabled = True
+                    Label7.Visible = False
+                    GroupBox4.Text = "RESULT: " & Me.ListView1.Items.Count.ToString & " Folders containing " & Me.ListView2.Items.Count.ToString & " Files"
+                Else
+                    Recursive(TextBox1.Text)
+                    GroupBox1.Enabled = True
+                    GroupBox3.Enabled = True
+                    GroupBox4.Enabled = True
+                    Label7.Visible = False
+                    GroupBox4.Text = "RESULT: " & Me.ListView1.Items.Count.ToString & " Folders containing " & Me.ListView2.Items.Count.ToString & " Files"
+                End If
+            End If
+            AutoSizeColumns(ListView1)
+            AutoSizeColumns(ListView2)
+        Else
+            MessageBox.Show("Path Not Entered!")
+        End If
+    End Sub
+
+    Public Sub AutoSizeColumns(ByVal objListView As ListView)
+        Dim objColumn As ColumnHeader
+        For Each objColumn In objListView.Columns
+            With objColumn
+                ' -1 sizes the column to its longest item and -2 sizes it to the header. Ten
+                ' pixels of padding are added, and the header size is used when the items are
+                ' narrower than the header text.
+                .Width = -1
+                .Width += 10
+                If .Width < objListView.CreateGraphics.MeasureString(.Text, objListView.Font).Width + 10 Then
+                    .Width = -2
+                End If
+            End With
+        Next
+    End Sub
+
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        If TextBox1.Text.Length < 1 Then
+            MessageBox.Show("Path Not Selected!")
+        Else
+            Dim i As Integer = 0
+            Dim lngIDX As Integer
+            Dim lngIDX2 As Integer
+            ' Files are renamed before folders because ListView2 holds full paths under the
+            ' original folder names, and renaming folders first would leave those paths pointing
+            ' at locations that no longer exist.
+            lngIDX = ListView2.Items.Count - 1
+            lngIDX2 = ListView1.Items.Count - 1
+
+            ' PROCCESS LIST VIEW #2 -- FILES
+            If ListView2.Items.Count > 0 Then
+                Label7.Visible = True
+                GroupBox1.Enabled = False
+                GroupBox3.Enabled = False
+                GroupBox4.Enabled = False
+                For i = 0 To lngIDX
+                    If CheckBox2.Checked = True Then
+                        Dim strF As String
+                        Dim strZ As String
+                        Dim strY As String
+                        strZ = getFileNameFromPath(ListView2.Items(i).Text)
+                        ' Directory part including the trailing backslash, e.g. "C:\a\b c.txt"
+                        ' gives strZ "b c.txt" and strY "C:\a\".
+                        strY = ListView2.Items(i).Text.Substring(0, ListView2.Items(i).Text.Length - strZ.Length)
+                        strF = unichar.UnicodeStrings.LatinToAscii(strZ)
+                        ' Compared with the exact ComboBox2 item text. Any other text, including
+                        ' "No Action", leaves spaces as they are.
+                        If ComboBox2.Text = "With Dots [ . ]" Then
+                            strF = strF.Replace(" ", ".")
+                        End If
+                        If ComboBox2.Text = "With Underscores [ _ ]" Then
+                            strF = strF.Replace(" ", "_")
+                        End If
+                        strF = strY & strF
+                        Rename(ListView2.Items(i).Text, strF)
+                    End If
+
+                Next
+                GroupBox1.Enabled = True
+                GroupBox3.Enabled = True
+                GroupBox4.Enabled = True
+                Label7.Visible = False
+            Else
+                MessageBox.Show("Select the path and create the list first!")
+            End If
+            Dim ii As Integer = 0
+            Dim iii As Integer = 0
+
+            ' PROCESS FOLDERS
+            If ListView1.Items.Count > 0 Then
+                If CheckBox1.Checked = True Then
+                    For i = 0 To lngIDX2
+                        Dim OldWord As String
+                        Dim NewWord As String
+                        Dim OldWord2 As String
+                        Dim NewWord2 As String
+                        OldWord2 = ListView1.Items(i).Text
+                        OldWord = getfinalfolder(OldWord2)
+                        NewWord = unichar.UnicodeStrings.LatinToAscii(OldWord)
+                        If ComboBox2.Text = "With Dots [ . ]" Then
+                            NewWord = NewWord.Replace(" ", ".")
+                        End If
+                        If ComboBox2.Text = "With Underscores [ _ ]" Then
+                            NewWord = NewWord.Replace(" ", "_")
+                        End If
+                        ' New full path of this folder, used to rewrite the stored paths; it is
+                        ' built by text replacement, not from the file system.
+                        NewWord2 = OldWord2.Replace(OldWord, NewWord)
+                        ' Item 0 is always the root added when the list was built, so TextBox1
+                        ' follows the renamed root and the relist below scans the new path.
+                        If i = 0 Then
+                            TextBox1.Text = NewWord2
+                        End If
+                        Try
+                            ' RenameDirectory takes only the new name, not a path, so NewWord is
+                            ' passed here. A failed rename is ignored and the loop goes on.
+                            My.Computer.FileSystem.RenameDirectory(OldWord2, NewWord)
+                        Catch ex As Exception
+                        End Try
+
+
+                        ' Rewrites every listed path under the renamed folder. This works because
+                        ' ListView1 lists each folder before its subfolders, so a parent is
+                        ' renamed before its children are reached.
+                        For ii = 0 To lngIDX2
+                            ListView1.Items(ii).Text = (ListView1.Items(ii).Text.Replace(OldWord2, NewWord2))
+                        Next
+
+                    Next
+
+                End If
+                ' Rebuilds both lists from the current TextBox1 path.
+                Button1.PerformClick()
+            End If
+        End If
+    End Sub
+
+    Function getFileNameFromPath(ByVal pathAndFile As String) As String
+
+        Dim aryParts As Object = Split(pathAndFile, "\")
+        Return aryParts(UBound(aryParts))
+    End Function
+
+    ''' <summary>
+    ''' Name after the last backslash, cut at its first dot, e.g. "C:\a\b.c.txt" gives "b".
+    ''' </summary>
+    Function GetFileName(ByVal flname As String) As String
+        Dim Pth As String
+        Dim cntr As Integer
+        cntr = 0
+        For i = 1 To Len(flname)
+            If Mid$(flname, i, 1) = "\" Then
+                cntr = i
+            End If
+        Next i
+        Pth = Strings.Right(flname, Len(flname) - cntr)
+        cntr = InStr(Pth, ".")
+        If Not cntr = 0 Then
+            Pth = Strings.Left(Pth, cntr - 1)
+        End If
+        Return Pth
+    End Function
+
+    Function getfinalfolder(ByVal path As String) As String
+        ' Text after the last backslash. With no backslash it returns the whole string, and with a
+        ' trailing backslash it returns "".
+        Return Mid(path, InStrRev(path, "\") + 1)
+    End Function
+
+End Class
