@@ -212,7 +212,7 @@ Public Class Form1
 
     Function getFileNameFromPath(ByVal pathAndFile As String) As String
 
-        Dim aryParts As Object = Split(pathAndFile, "\")
+        Dim aryParts As Object = Split(pathAndFile, IO.Path.DirectorySeparatorChar)
         Return aryParts(UBound(aryParts))
     End Function
 
@@ -237,9 +237,9 @@ Public Class Form1
     End Function
 
     Function getfinalfolder(ByVal path As String) As String
-        ' Text after the last backslash. With no backslash it returns the whole string, and with a
-        ' trailing backslash it returns "".
-        Return Mid(path, InStrRev(path, "\") + 1)
+        ' Text after the last directory separator. With no separator it returns the whole string, and
+        ' with a trailing separator it returns "".
+        Return Mid(path, InStrRev(path, IO.Path.DirectorySeparatorChar) + 1)
     End Function
 
 End Class
