@@ -65,25 +65,34 @@ Public Class Form1
                 GroupBox1.Enabled = False
                 GroupBox3.Enabled = False
                 GroupBox4.Enabled = False
-                If CheckBox3.Checked = False Then
-                    Dim Files() As String = Directory.GetFiles(TextBox1.Text)
-                    Dim sFile As String
-                    For Each sFile In Files
-                        ListView2.Items.Add(sFile.ToString)
-                    Next
+                Try
+                    If CheckBox3.Checked = False Then
+                        Dim Files() As String = Directory.GetFiles(TextBox1.Text)
+                        Dim sFile As String
+                        For Each sFile In Files
+                            ListView2.Items.Add(sFile.ToString)
+                        Next
+                        GroupBox1.Enabled = True
+                        GroupBox3.Enabled = True
+                        GroupBox4.Enabled = True
+                        Label7.Visible = False
+                        GroupBox4.Text = "RESULT: " & Me.ListView1.Items.Count.ToString & " Folders containing " & Me.ListView2.Items.Count.ToString & " Files"
+                    Else
+                        Recursive(TextBox1.Text)
+                        GroupBox1.Enabled = True
+                        GroupBox3.Enabled = True
+                        GroupBox4.Enabled = True
+                        Label7.Visible = False
+                        GroupBox4.Text = "RESULT: " & Me.ListView1.Items.Count.ToString & " Folders containing " & Me.ListView2.Items.Count.ToString & " Files"
+                    End If
+                Catch ex As Exception
+                    ' A path that does not exist or a folder that cannot be read stops the list.
                     GroupBox1.Enabled = True
                     GroupBox3.Enabled = True
                     GroupBox4.Enabled = True
                     Label7.Visible = False
-                    GroupBox4.Text = "RESULT: " & Me.ListView1.Items.Count.ToString & " Folders containing " & Me.ListView2.Items.Count.ToString & " Files"
-                Else
-                    Recursive(TextBox1.Text)
-                    GroupBox1.Enabled = True
-                    GroupBox3.Enabled = True
-                    GroupBox4.Enabled = True
-                    Label7.Visible = False
-                    GroupBox4.Text = "RESULT: " & Me.ListView1.Items.Count.ToString & " Folders containing " & Me.ListView2.Items.Count.ToString & " Files"
-                End If
+                    MessageBox.Show(ex.Message)
+                End Try
             End If
             AutoSizeColumns(ListView1)
             AutoSizeColumns(ListView2)
@@ -101,9 +110,11 @@ Public Class Form1
                 ' narrower than the header text.
                 .Width = -1
                 .Width += 10
-                If .Width < objListView.CreateGraphics.MeasureString(.Text, objListView.Font).Width + 10 Then
-                    .Width = -2
-                End If
+                Using objGraphics = objListView.CreateGraphics
+                    If .Width < objGraphics.MeasureString(.Text, objListView.Font).Width + 10 Then
+                        .Width = -2
+                    End If
+                End Using
             End With
         Next
     End Sub
@@ -147,7 +158,12 @@ Public Class Form1
                             strF = strF.Replace(" ", "_")
                         End If
                         strF = strY & strF
-                        Rename(ListView2.Items(i).Text, strF)
+                        Try
+                            ' A file that cannot be renamed, e.g. when the new name is taken, is
+                            ' left as it is and the loop goes on.
+                            Rename(ListView2.Items(i).Text, strF)
+                        Catch ex As Exception
+                        End Try
                     End If
 
                 Next
@@ -179,8 +195,8 @@ Public Class Form1
                             NewWord = NewWord.Replace(" ", "_")
                         End If
                         ' New full path of this folder, used to rewrite the stored paths; it is
-                        ' built by text replacement, not from the file system.
-                        NewWord2 = OldWord2.Replace(OldWord, NewWord)
+                        ' built by replacing the final folder name, not from the file system.
+                        NewWord2 = OldWord2.Substring(0, OldWord2.Length - OldWord.Length) & NewWord
                         ' Item 0 is always the root added when the list was built, so TextBox1
                         ' follows the renamed root and the relist below scans the new path.
                         If i = 0 Then
@@ -188,9 +204,14 @@ Public Class Form1
                         End If
                         Try
                             ' RenameDirectory takes only the new name, not a path, so NewWord is
-                            ' passed here. A failed rename is ignored and the loop goes on.
+                            ' passed here. A failed rename leaves the stored paths and TextBox1 as
+                            ' they were and the loop goes on.
                             My.Computer.FileSystem.RenameDirectory(OldWord2, NewWord)
                         Catch ex As Exception
+                            NewWord2 = OldWord2
+                            If i = 0 Then
+                                TextBox1.Text = OldWord2
+                            End If
                         End Try
 
 
@@ -198,7 +219,9 @@ Public Class Form1
                         ' ListView1 lists each folder before its subfolders, so a parent is
                         ' renamed before its children are reached.
                         For ii = 0 To lngIDX2
-                            ListView1.Items(ii).Text = (ListView1.Items(ii).Text.Replace(OldWord2, NewWord2))
+                            If (ListView1.Items(ii).Text & IO.Path.DirectorySeparatorChar).StartsWith(OldWord2 & IO.Path.DirectorySeparatorChar, StringComparison.Ordinal) Then
+                                ListView1.Items(ii).Text = NewWord2 & ListView1.Items(ii).Text.Substring(OldWord2.Length)
+                            End If
                         Next
 
                     Next

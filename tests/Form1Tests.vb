@@ -87,7 +87,9 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub RunRenamesToAccentFreeNamesAndListsAgain()
-        frm.TextBox1.Text = Make("Café au lait.txt", "plain.txt", "Été dir/", "Été dir/naïve.doc")
+        ' "Été dir 2" and "Été dir 2 b" begin with a sibling's name. Ou and Nu.txt take the names
+        ' that Où and Ñu.txt would get, so those two stay as they are.
+        frm.TextBox1.Text = Make("Café au lait.txt", "plain.txt", "Été dir/", "Été dir/naïve.doc", "Été dir 2 b/", "Été dir 2/", "Où/", "Où/Là/", "Ou/", "Ñu.txt", "Nu.txt")
         frm.Button1.PerformClick()
         frm.ComboBox2.Text = "With Underscores [ _ ]"
         frm.Button3.PerformClick()
@@ -95,9 +97,15 @@ Public Class Form1Tests
         Assert.True(File.Exists(Path.Combine(strRoot, "plain.txt")))
         Assert.True(File.Exists(Path.Combine(strRoot, "Ete_dir/naive.doc")))
         Assert.False(Directory.Exists(Path.Combine(strRoot, "Été dir")))
-        Assert.Equal({"", "/Ete_dir"}, Items(frm.ListView1))
-        Assert.Equal({"/Cafe_au_lait.txt", "/Ete_dir/naive.doc", "/plain.txt"}, Items(frm.ListView2))
-        Assert.Equal("RESULT: 2 Folders containing 3 Files", frm.GroupBox4.Text)
+        Assert.Equal({"", "/Ete_dir", "/Ete_dir_2", "/Ete_dir_2_b", "/Ou", "/Où", "/Où/La"}, Items(frm.ListView1))
+        Assert.Equal({"/Cafe_au_lait.txt", "/Ete_dir/naive.doc", "/Nu.txt", "/plain.txt", "/Ñu.txt"}, Items(frm.ListView2))
+        Assert.Equal("RESULT: 7 Folders containing 5 Files", frm.GroupBox4.Text)
+
+        ' A path typed with a trailing separator has no final folder name to rename.
+        frm.TextBox1.Text = strRoot & "/"
+        frm.Button1.PerformClick()
+        frm.Button3.PerformClick()
+        Assert.Equal("RESULT: 7 Folders containing 5 Files", frm.GroupBox4.Text)
     End Sub
 
     <Fact>
@@ -108,6 +116,9 @@ Public Class Form1Tests
         frm.TextBox1.Text = Make("Été/")
         Assert.Equal({"Select the path and create the list first!"}, Answered(frm.Button3))
         Assert.True(Directory.Exists(Path.Combine(strRoot, "Été")))
+        frm.TextBox1.Text = Path.Combine(strRoot, "none")
+        Assert.Single(Answered(frm.Button1))
+        Assert.True(frm.GroupBox1.Enabled AndAlso Not frm.Label7.Visible)
     End Sub
 
 End Class
