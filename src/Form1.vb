@@ -159,8 +159,9 @@ Public Class Form1
                         End If
                         strF = strY & strF
                         Try
-                            ' A file that cannot be renamed, e.g. when the new name is taken, is
-                            ' left as it is and the loop goes on.
+                            ' A file that cannot be renamed, e.g. when the new name is taken (Mono
+                            ' counts the file's own unchanged name as taken), is left as it is and
+                            ' the loop goes on.
                             Rename(ListView2.Items(i).Text, strF)
                         Catch ex As Exception
                         End Try
