@@ -9,12 +9,12 @@ Public Class Form1
         Dim aryFI() As System.IO.FileInfo = objDir.GetFiles
         Dim idx As Integer
         For idx = 0 To aryFI.Length - 1
-            ListView2.Items.Add(aryFI(idx).FullName.ToString)
+            ListView2.Items.Add(aryFI(idx).FullName)
         Next
         Dim aryDI() As System.IO.DirectoryInfo
         aryDI = objDir.GetDirectories
         For idx = 0 To aryDI.Length - 1
-            ListView1.Items.Add(aryDI(idx).FullName.ToString)
+            ListView1.Items.Add(aryDI(idx).FullName)
             Recursive(aryDI(idx), 1)
         Next
     End Function
@@ -26,12 +26,12 @@ Public Class Form1
         Dim idx As Integer
         Dim aryFI() As System.IO.FileInfo = oDir.GetFiles
         For idx = 0 To aryFI.Length - 1
-            ListView2.Items.Add(aryFI(idx).FullName.ToString)
+            ListView2.Items.Add(aryFI(idx).FullName)
         Next
         Dim aryDI() As System.IO.DirectoryInfo
         aryDI = oDir.GetDirectories
         For idx = 0 To aryDI.Length - 1
-            ListView1.Items.Add(aryDI(idx).FullName.ToString)
+            ListView1.Items.Add(aryDI(idx).FullName)
             Recursive(aryDI(idx), intLevel + 1)
         Next
     End Function
@@ -46,8 +46,8 @@ Public Class Form1
         FolderBrowserDialog1.ShowDialog()
         ' The dialog result is not checked. A path of one character or less leaves TextBox1
         ' unchanged.
-        If FolderBrowserDialog1.SelectedPath.ToString.Length > 1 Then
-            TextBox1.Text = FolderBrowserDialog1.SelectedPath.ToString
+        If FolderBrowserDialog1.SelectedPath.Length > 1 Then
+            TextBox1.Text = FolderBrowserDialog1.SelectedPath
         End If
     End Sub
 
@@ -70,7 +70,7 @@ Public Class Form1
                         Dim Files() As String = Directory.GetFiles(TextBox1.Text)
                         Dim sFile As String
                         For Each sFile In Files
-                            ListView2.Items.Add(sFile.ToString)
+                            ListView2.Items.Add(sFile)
                         Next
                         GroupBox1.Enabled = True
                         GroupBox3.Enabled = True
@@ -176,7 +176,6 @@ Public Class Form1
                 MessageBox.Show("Select the path and create the list first!")
             End If
             Dim ii As Integer = 0
-            Dim iii As Integer = 0
 
             ' PROCESS FOLDERS
             If ListView1.Items.Count > 0 Then
@@ -236,7 +235,7 @@ Public Class Form1
 
     Function getFileNameFromPath(ByVal pathAndFile As String) As String
 
-        Dim aryParts As Object = Split(pathAndFile, IO.Path.DirectorySeparatorChar)
+        Dim aryParts() As String = Split(pathAndFile, IO.Path.DirectorySeparatorChar)
         Return aryParts(UBound(aryParts))
     End Function
 
