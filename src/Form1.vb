@@ -141,28 +141,28 @@ Public Class Form1
                 GroupBox4.Enabled = False
                 For i = 0 To lngIDX
                     If CheckBox2.Checked = True Then
-                        Dim strF As String
-                        Dim strZ As String
-                        Dim strY As String
-                        strZ = getFileNameFromPath(ListView2.Items(i).Text)
+                        Dim strNewFile As String
+                        Dim strFileName As String
+                        Dim strFolder As String
+                        strFileName = getFileNameFromPath(ListView2.Items(i).Text)
                         ' Directory part including the trailing backslash, e.g. "C:\a\b c.txt"
-                        ' gives strZ "b c.txt" and strY "C:\a\".
-                        strY = ListView2.Items(i).Text.Substring(0, ListView2.Items(i).Text.Length - strZ.Length)
-                        strF = unichar.UnicodeStrings.LatinToAscii(strZ)
+                        ' gives strFileName "b c.txt" and strFolder "C:\a\".
+                        strFolder = ListView2.Items(i).Text.Substring(0, ListView2.Items(i).Text.Length - strFileName.Length)
+                        strNewFile = unichar.UnicodeStrings.LatinToAscii(strFileName)
                         ' Compared with the exact ComboBox2 item text. Any other text, including
                         ' "No Action", leaves spaces as they are.
                         If ComboBox2.Text = "With Dots [ . ]" Then
-                            strF = strF.Replace(" ", ".")
+                            strNewFile = strNewFile.Replace(" ", ".")
                         End If
                         If ComboBox2.Text = "With Underscores [ _ ]" Then
-                            strF = strF.Replace(" ", "_")
+                            strNewFile = strNewFile.Replace(" ", "_")
                         End If
-                        strF = strY & strF
+                        strNewFile = strFolder & strNewFile
                         Try
                             ' A file that cannot be renamed, e.g. when the new name is taken (Mono
                             ' counts the file's own unchanged name as taken), is left as it is and
                             ' the loop goes on.
-                            Rename(ListView2.Items(i).Text, strF)
+                            Rename(ListView2.Items(i).Text, strNewFile)
                         Catch ex As Exception
                         End Try
                     End If
